@@ -15,6 +15,23 @@ Public Class ColorModeButton
         End Set
     End Property
 
+    ''' <summary>
+    ''' The designers' name for Checked.
+    ''' </summary>
+    Public Property Value() As Boolean
+        Get
+            Return Checked
+        End Get
+        Set(ByVal value As Boolean)
+            Checked = value
+        End Set
+    End Property
+
+    Public Property BorderColor As Color
+    Public Property CheckBoxColor As Color
+    Public Property CheckSignColor As Color
+    Public Property CheckSignWeight As Single
+
     Public Function GetColorMode() As Integer
         Return m_ColorMode
     End Function

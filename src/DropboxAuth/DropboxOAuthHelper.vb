@@ -26,12 +26,17 @@ Module DropboxOAuthHelper
         http.Prefixes.Add(LoopbackHost)
         http.Start()
 
-        System.Diagnostics.Process.Start(AuthorizeUri.AbsoluteUri)
+        ' As in the settings form, a failure to start the browser is swallowed; the listener still
+        ' waits for the sign-in requests.
+        Try
+            System.Diagnostics.Process.Start(AuthorizeUri.AbsoluteUri)
+        Catch : End Try
         ' This answers only the first request to the listener; the token is read from the request
         ' after it.
         Await WriteResponseAsync(http)
 
         Dim result As OAuth2Response = Await ListenForTokenAsync(http)
+        http.Stop()
 
         If result IsNot Nothing Then
             Console.WriteLine("Uid: {0}", result.Uid)

@@ -95,6 +95,13 @@ Module ScanState
     Public DoCancelDropbox As Boolean
 
 
+    ''' <summary>
+    ''' The salted literals are not decoded here; the text is handed on as it is.
+    ''' </summary>
+    Public Function DecryptSalted(ByVal s As String) As String
+        Return s
+    End Function
+
     Public Function LoadThumbnail(ByVal s As String) As Image
         Return Nothing
     End Function

@@ -17,6 +17,114 @@ Namespace FileDuplicateFinder
         'Required by the Windows Form Designer
         Private components As System.ComponentModel.IContainer
 
+        'NOTE: The following procedure is required by the Windows Form Designer
+        'It can be modified using the Windows Form Designer.
+        'Do not modify it using the code editor.
+        <System.Diagnostics.DebuggerStepThrough()>
+        Private Sub InitializeComponent()
+            Me.components = New System.ComponentModel.Container()
+            Me.lblSpace1 = New LabelControls.CaptionLabel()
+            Me.btnSettings = New System.Windows.Forms.Button()
+            Me.btnActivate = New System.Windows.Forms.Button()
+            Me.btnCloud = New System.Windows.Forms.Button()
+            Me.btnSearch = New System.Windows.Forms.Button()
+            Me.btnMark = New System.Windows.Forms.Button()
+            Me.btnMusic = New System.Windows.Forms.Button()
+            Me.btnMove = New System.Windows.Forms.Button()
+            Me.SuspendLayout()
+            '
+            'lblSpace1
+            '
+            Me.lblSpace1.Dock = System.Windows.Forms.DockStyle.Top
+            Me.lblSpace1.Location = New System.Drawing.Point(0, 0)
+            Me.lblSpace1.Name = "lblSpace1"
+            Me.lblSpace1.Size = New System.Drawing.Size(494, 40)
+            Me.lblSpace1.TabIndex = 0
+            Me.lblSpace1.Title = "File Duplicate Finder"
+            '
+            'btnSettings
+            '
+            Me.btnSettings.Location = New System.Drawing.Point(12, 56)
+            Me.btnSettings.Name = "btnSettings"
+            Me.btnSettings.Size = New System.Drawing.Size(110, 30)
+            Me.btnSettings.TabIndex = 1
+            Me.btnSettings.Text = "Settings"
+            Me.btnSettings.UseVisualStyleBackColor = True
+            '
+            'btnActivate
+            '
+            Me.btnActivate.Location = New System.Drawing.Point(132, 56)
+            Me.btnActivate.Name = "btnActivate"
+            Me.btnActivate.Size = New System.Drawing.Size(110, 30)
+            Me.btnActivate.TabIndex = 2
+            Me.btnActivate.Text = "Activate"
+            Me.btnActivate.UseVisualStyleBackColor = True
+            '
+            'btnCloud
+            '
+            Me.btnCloud.Location = New System.Drawing.Point(252, 56)
+            Me.btnCloud.Name = "btnCloud"
+            Me.btnCloud.Size = New System.Drawing.Size(110, 30)
+            Me.btnCloud.TabIndex = 3
+            Me.btnCloud.Text = "Cloud"
+            Me.btnCloud.UseVisualStyleBackColor = True
+            '
+            'btnSearch
+            '
+            Me.btnSearch.Location = New System.Drawing.Point(372, 56)
+            Me.btnSearch.Name = "btnSearch"
+            Me.btnSearch.Size = New System.Drawing.Size(110, 30)
+            Me.btnSearch.TabIndex = 4
+            Me.btnSearch.Text = "Search"
+            Me.btnSearch.UseVisualStyleBackColor = True
+            '
+            'btnMark
+            '
+            Me.btnMark.Location = New System.Drawing.Point(12, 96)
+            Me.btnMark.Name = "btnMark"
+            Me.btnMark.Size = New System.Drawing.Size(110, 30)
+            Me.btnMark.TabIndex = 5
+            Me.btnMark.Text = "Mark"
+            Me.btnMark.UseVisualStyleBackColor = True
+            '
+            'btnMusic
+            '
+            Me.btnMusic.Location = New System.Drawing.Point(132, 96)
+            Me.btnMusic.Name = "btnMusic"
+            Me.btnMusic.Size = New System.Drawing.Size(110, 30)
+            Me.btnMusic.TabIndex = 6
+            Me.btnMusic.Text = "Set Mood"
+            Me.btnMusic.UseVisualStyleBackColor = True
+            '
+            'btnMove
+            '
+            Me.btnMove.Location = New System.Drawing.Point(252, 96)
+            Me.btnMove.Name = "btnMove"
+            Me.btnMove.Size = New System.Drawing.Size(110, 30)
+            Me.btnMove.TabIndex = 7
+            Me.btnMove.Text = "Move"
+            Me.btnMove.UseVisualStyleBackColor = True
+            '
+            'MainForm
+            '
+            Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+            Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+            Me.ClientSize = New System.Drawing.Size(494, 140)
+            Me.Controls.Add(Me.btnSettings)
+            Me.Controls.Add(Me.btnActivate)
+            Me.Controls.Add(Me.btnCloud)
+            Me.Controls.Add(Me.btnSearch)
+            Me.Controls.Add(Me.btnMark)
+            Me.Controls.Add(Me.btnMusic)
+            Me.Controls.Add(Me.btnMove)
+            Me.Controls.Add(Me.lblSpace1)
+            Me.Name = "MainForm"
+            Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+            Me.Text = "File Duplicate Finder"
+            Me.ResumeLayout(False)
+
+        End Sub
+
         ''' <summary>
         ''' WithEvents lets handlers attach through Handles clauses; assigning a new instance to one
         ''' of these fields moves those handlers from the old object to the new one.

@@ -35,6 +35,8 @@ Partial Class ProgressDialog
         Me.Opt1 = New System.Windows.Forms.RadioButton()
         Me.lbl1 = New System.Windows.Forms.Label()
         Me.tbl1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.bwWorker = New System.ComponentModel.BackgroundWorker()
+        Me.xTimer = New System.Windows.Forms.Timer(Me.components)
         Me.Panel1.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.tbl1.SuspendLayout()
@@ -203,6 +205,11 @@ Partial Class ProgressDialog
         Me.tbl1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 30.0!))
         Me.tbl1.Size = New System.Drawing.Size(554, 92)
         Me.tbl1.TabIndex = 31
+        '
+        'bwWorker
+        '
+        Me.bwWorker.WorkerReportsProgress = True
+        Me.bwWorker.WorkerSupportsCancellation = True
         '
         'ProgressDialog
         '

@@ -19,7 +19,7 @@ Public Class ProgressDialog
     Dim DoCancel As Boolean
 
 
-    Private Sub Header_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Header_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel1.MouseDown
 
         ' Releasing mouse capture and then sending a caption click makes Windows treat the press
         ' as a title-bar drag, so the borderless form can be moved.
@@ -27,7 +27,7 @@ Public Class ProgressDialog
         SendMessage(Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
 
-    Private Sub Close_Click(sender As Object, e As EventArgs)
+    Private Sub Close_Click(sender As Object, e As EventArgs) Handles btnX.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
 
@@ -49,11 +49,15 @@ Public Class ProgressDialog
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub CancelWork_Click(sender As Object, e As EventArgs)
+    Private Sub StartWork_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        bwWorker.RunWorkerAsync()
+    End Sub
+
+    Private Sub CancelWork_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         bwWorker.CancelAsync()
     End Sub
 
-    Private Sub FinishProgress(sender As Object, e As EventArgs)
+    Private Sub FinishProgress(sender As Object, e As EventArgs) Handles bwWorker.RunWorkerCompleted
         Threading.Thread.Sleep(500)
         lblPercent.Text = "100%"
     End Sub
@@ -66,7 +70,7 @@ Public Class ProgressDialog
     End Sub
 
 
-    Private Sub bwWorker_DoWork(sender As Object, e As DoWorkEventArgs)
+    Private Sub bwWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles bwWorker.DoWork
         Try
             Dim Obj As BackgroundWorker = CType(sender, BackgroundWorker)
 
@@ -98,12 +102,12 @@ Public Class ProgressDialog
     End Sub
 
 
-    Private Sub bwWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs)
+    Private Sub bwWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles bwWorker.RunWorkerCompleted
         GC.Collect()
     End Sub
 
 
-    Private Sub xTimer_Tick(sender As Object, e As EventArgs)
+    Private Sub xTimer_Tick(sender As Object, e As EventArgs) Handles xTimer.Tick
         lblPercent.Text = xTimer.Interval & "%"
     End Sub
 

@@ -18,6 +18,17 @@ Public Class LicenseClient
     Private _ExpDate As String
     Private _Hash1 As String
     Public PurchasedVersion As String
+    Private strMacAddress As String
+    Private strMachineID As String
+
+    Private Const cDayOffSet As Long = 0
+    ' A code starts with its prefix and the seven digits of its day count.
+    Private Const cNumOfDaysLimit As Integer = 11
+
+    ' The licence servers are settings (App.config).
+    Private _LicenseServer As String = Global.System.Configuration.ConfigurationManager.AppSettings("LicenseServer")
+    Private _ReActivationServer As String = Global.System.Configuration.ConfigurationManager.AppSettings("ReActivationServer")
+    Private _AutoCheckServer As String = Global.System.Configuration.ConfigurationManager.AppSettings("AutoCheckServer")
 
     Public Sub New(ByVal AppCode As Integer, ByVal AppName As String, ByVal AppVersion As String)
 
@@ -150,11 +161,13 @@ Public Class LicenseClient
         strMachine = GetMachineName()
         strMachine = UCase(Left(strMachine, 3))
         _MachineName = strMachine
+        MySpecial._OnlineMachineID = GetMacMachineCode()
 
         Return UCase(Trim(MySpecial._OnlineMachineID))
     End Function
 
     Public Function GetOfflineMachineId() As String
+        MySpecial._OffLineMachineID = GetDriveMachineCode()
 
         Return UCase(Trim(MySpecial._OffLineMachineID))
 
@@ -368,10 +381,50 @@ Public Class LicenseClient
         Return strReturn
 
     End Function
+    Private Function getNumberOfDays(ByVal strLicenseCode As String) As Long
+        Return CLng(GetDaysFromBase(ExtractKeySegment(strLicenseCode)))
+    End Function
+    Private Function Convert_Decoder(ByVal strInValue As String) As String
+
+        Dim lngBaseDays As Long
+
+        ' The day count goes onto the base that GetDaysFromBase takes off again, as the seven
+        ' digits that ExtractKeySegment reads back.
+        lngBaseDays = DateDiff(DateInterval.Day, CDate("1/1/1900"), CDate("1/1/2001"))
+
+        Return AddCodePrefix(PadValue(RotateKeySuffix(FormatInValue(Format(CLng(strInValue) + lngBaseDays, "0000000")))))
+    End Function
+    Private Function getDriveInfo(ByVal strDrv As String) As String
+
+        Dim objDrive As DriveInfo
+        Dim strInfo As String
+
+        ' Without drive letters (Mono) the drive that holds the program stands in for strDrv.
+        objDrive = DriveInfo.GetDrives().FirstOrDefault(Function(d) d.Name.StartsWith(strDrv & ":"))
+        If objDrive Is Nothing Then
+            objDrive = New DriveInfo(Path.GetPathRoot(AppDomain.CurrentDomain.BaseDirectory))
+        End If
+
+        strInfo = objDrive.Name & " " & objDrive.DriveFormat & " " & objDrive.TotalSize & " "
+        ' Repeated past the 1029 characters that GetDriveCode reads back from the end.
+        Return String.Concat(Enumerable.Repeat(strInfo, 1100 \ strInfo.Length + 1))
+    End Function
+    Private Function GetCodeReleaseDate(ByVal AppCode As Integer) As String
+        Return File.GetLastWriteTime(Reflection.Assembly.GetExecutingAssembly().Location).ToShortDateString()
+    End Function
+    Private Function GetMachineName() As String
+        Return Environment.MachineName
+    End Function
     Private Function GetLastFour(ByVal strInString As String) As String
         GetLastFour = Right(strInString, 4)
         Return GetLastFour
     End Function
 
 End Class
+
+Module MySpecial
+    Public _OnlineMachineID As String
+    Public _OffLineMachineID As String
+    Public strMac As String
+End Module
 End Namespace

@@ -29,6 +29,7 @@ Partial Class MarkingForm
         Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
         Me.btnX = New System.Windows.Forms.Button()
+        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         Me.SuspendLayout()
         '
         'Panel1
@@ -196,5 +197,6 @@ Partial Class MarkingForm
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
     Friend WithEvents btnX As System.Windows.Forms.Button
     Friend WithEvents chk1 As CustomControls.ColorModeButton
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
 End Class
 End Namespace

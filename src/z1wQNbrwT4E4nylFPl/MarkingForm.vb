@@ -26,7 +26,7 @@ Public Class MarkingForm
         FormSetColor.RadioButton2.Checked = True
         FormSetColor.lblColor.ForeColor = Color.Transparent
 
-        FormMainPlaylist.mark_selected_tracks_status(0)
+        FileDuplicateFinder.MainForm.mark_selected_tracks_status(0)
         Me.Close()
     End Sub
     Private Sub btnMark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMark.Click

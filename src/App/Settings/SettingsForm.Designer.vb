@@ -64,6 +64,13 @@ Partial Public Class SettingsForm
         Me.TabPage3 = New System.Windows.Forms.TabPage()
         Me.cmbLanguage = New System.Windows.Forms.ComboBox()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
+        Me.llblWebsite = New System.Windows.Forms.LinkLabel()
+        Me.llblFacebook = New System.Windows.Forms.LinkLabel()
+        Me.llblTWitter = New System.Windows.Forms.LinkLabel()
+        Me.lnkCopyright = New System.Windows.Forms.LinkLabel()
+        Me.lnkReportBug = New System.Windows.Forms.LinkLabel()
+        Me.lblLicense = New System.Windows.Forms.LinkLabel()
+        Me.lnkLicense = New System.Windows.Forms.LinkLabel()
         Me.Panel1.SuspendLayout()
         Me.OptionsPanel.SuspendLayout()
         Me.CheckLayout.SuspendLayout()
@@ -442,6 +449,13 @@ Partial Public Class SettingsForm
         Me.TabPage3.Controls.Add(Me.Label2)
         Me.TabPage3.Controls.Add(Me.cmbLanguage)
         Me.TabPage3.Controls.Add(Me.PictureBox3)
+        Me.TabPage3.Controls.Add(Me.llblWebsite)
+        Me.TabPage3.Controls.Add(Me.llblFacebook)
+        Me.TabPage3.Controls.Add(Me.llblTWitter)
+        Me.TabPage3.Controls.Add(Me.lnkCopyright)
+        Me.TabPage3.Controls.Add(Me.lnkReportBug)
+        Me.TabPage3.Controls.Add(Me.lblLicense)
+        Me.TabPage3.Controls.Add(Me.lnkLicense)
         resources.ApplyResources(Me.TabPage3, "TabPage3")
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.UseVisualStyleBackColor = True
@@ -467,6 +481,62 @@ Partial Public Class SettingsForm
         Me.PictureBox3.Image = Global.My.Resources.Resources.globe
         Me.PictureBox3.Name = "PictureBox3"
         Me.PictureBox3.TabStop = False
+        '
+        'llblWebsite
+        '
+        Me.llblWebsite.AutoSize = True
+        Me.llblWebsite.Location = New System.Drawing.Point(40, 76)
+        Me.llblWebsite.Name = "llblWebsite"
+        Me.llblWebsite.TabStop = True
+        Me.llblWebsite.Text = "Website"
+        '
+        'llblFacebook
+        '
+        Me.llblFacebook.AutoSize = True
+        Me.llblFacebook.Location = New System.Drawing.Point(40, 96)
+        Me.llblFacebook.Name = "llblFacebook"
+        Me.llblFacebook.TabStop = True
+        Me.llblFacebook.Text = "Facebook"
+        '
+        'llblTWitter
+        '
+        Me.llblTWitter.AutoSize = True
+        Me.llblTWitter.Location = New System.Drawing.Point(40, 116)
+        Me.llblTWitter.Name = "llblTWitter"
+        Me.llblTWitter.TabStop = True
+        Me.llblTWitter.Text = "Twitter"
+        '
+        'lnkCopyright
+        '
+        Me.lnkCopyright.AutoSize = True
+        Me.lnkCopyright.Location = New System.Drawing.Point(40, 136)
+        Me.lnkCopyright.Name = "lnkCopyright"
+        Me.lnkCopyright.TabStop = True
+        Me.lnkCopyright.Text = "Copyright"
+        '
+        'lnkReportBug
+        '
+        Me.lnkReportBug.AutoSize = True
+        Me.lnkReportBug.Location = New System.Drawing.Point(40, 156)
+        Me.lnkReportBug.Name = "lnkReportBug"
+        Me.lnkReportBug.TabStop = True
+        Me.lnkReportBug.Text = "Report a bug"
+        '
+        'lblLicense
+        '
+        Me.lblLicense.AutoSize = True
+        Me.lblLicense.Location = New System.Drawing.Point(40, 176)
+        Me.lblLicense.Name = "lblLicense"
+        Me.lblLicense.TabStop = True
+        Me.lblLicense.Text = "Unlock"
+        '
+        'lnkLicense
+        '
+        Me.lnkLicense.AutoSize = True
+        Me.lnkLicense.Location = New System.Drawing.Point(40, 196)
+        Me.lnkLicense.Name = "lnkLicense"
+        Me.lnkLicense.TabStop = True
+        Me.lnkLicense.Text = "Licence"
         '
         'SettingsForm
         '
@@ -551,6 +621,13 @@ Partial Public Class SettingsForm
     Friend WithEvents chkUpdate As CustomControls.ColorModeButton
     Friend WithEvents chkShellContext As CustomControls.ColorModeButton
     Friend WithEvents chkAutoPlay As CustomControls.ColorModeButton
+    Friend WithEvents llblWebsite As LinkLabel
+    Friend WithEvents llblFacebook As LinkLabel
+    Friend WithEvents llblTWitter As LinkLabel
+    Friend WithEvents lnkCopyright As LinkLabel
+    Friend WithEvents lnkReportBug As LinkLabel
+    Friend WithEvents lblLicense As LinkLabel
+    Friend WithEvents lnkLicense As LinkLabel
 
 
 End Class

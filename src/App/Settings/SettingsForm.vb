@@ -1,4 +1,5 @@
 Imports System.Runtime.InteropServices
+Imports DuplicateFinder
 Namespace App.Settings
 Partial Public Class SettingsForm
     Inherits Form
@@ -18,7 +19,7 @@ Partial Public Class SettingsForm
             Return cs
         End Get
     End Property
-    Private Sub Panel1_MouseDown(ByVal s As Object, ByVal [as] As MouseEventArgs)
+    Private Sub Panel1_MouseDown(ByVal s As Object, ByVal [as] As MouseEventArgs) Handles Panel1.MouseDown
         ' The control that got the MouseDown holds mouse capture. Release it first, or the
         ' system's window drag loop never receives the mouse.
         ReleaseCapture()
@@ -26,34 +27,34 @@ Partial Public Class SettingsForm
         ' since it has no title bar of its own.
         SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
-    Private Sub llblWebsite_Click(ByVal s As Object, ByVal [as] As EventArgs)
+    Private Sub llblWebsite_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles llblWebsite.Click
         ' Any failure to start the default handler is swallowed, so the click then does nothing.
         Try
             Process.Start("http://www.vendor.example")
         Catch : End Try
     End Sub
-    Private Sub llblFacebook_Click(ByVal s As Object, ByVal [as] As EventArgs)
+    Private Sub llblFacebook_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles llblFacebook.Click
         Try
             Process.Start("https://www.facebook.com/vendorapp")
         Catch : End Try
     End Sub
-    Private Sub llblTWitter_Click(ByVal s As Object, ByVal [as] As EventArgs)
+    Private Sub llblTWitter_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles llblTWitter.Click
         Try
             Process.Start("https://twitter.com/vendordev")
         Catch : End Try
     End Sub
-    Private Sub lblLicense_Click(ByVal s As Object, ByVal [as] As EventArgs)
+    Private Sub lblLicense_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles lblLicense.Click
         Try
             Process.Start("http://df8.vendor.example/unlock/")
         Catch : End Try
     End Sub
-    Private Sub lnkCopyright_Click(ByVal s As Object, ByVal [as] As EventArgs)
+    Private Sub lnkCopyright_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles lnkCopyright.Click
         Try
             Process.Start("http://www.vendor.example/?page_id=417")
         Catch : End Try
 
     End Sub
-    Private Sub lnkReportBug_Click(ByVal s As Object, ByVal [as] As LinkLabelLinkClickedEventArgs)
+    Private Sub lnkReportBug_Click(ByVal s As Object, ByVal [as] As LinkLabelLinkClickedEventArgs) Handles lnkReportBug.LinkClicked
         Try
             ' The version string holds only digits and dots, so it can be appended to the mailto
             ' body without escaping.
@@ -61,11 +62,26 @@ Partial Public Class SettingsForm
         Catch : End Try
 
     End Sub
-    Private Sub btnX_Click(ByVal s As Object, ByVal [as] As EventArgs)
+    Private Sub btnX_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles btnX.Click
     End Sub
-    Private Sub btnOK_Click(ByVal s As Object, ByVal [as] As EventArgs)
+    Private Sub btnOK_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles btnOK.Click
+        ' Each option is stored under its control's name and the settings file is written.
+        For Each chk In Options()
+            Setting.Remove(chk.Name)
+            Setting.Set(chk.Name, chk.Checked)
+            Setting.Save(chk.Name)
+        Next
     End Sub
-    Private Sub lnkLicense_Click(ByVal s As Object, ByVal [as] As EventArgs)
+    Private Sub SettingsForm_Load(ByVal s As Object, ByVal [as] As EventArgs) Handles Me.Load
+        For Each chk In Options()
+            chk.Checked = CBool(Setting.Get(chk.Name, chk.Checked))
+        Next
+    End Sub
+    Private Function Options() As CustomControls.ColorModeButton()
+        Return {chkSHA256, chkContent, chkFileDate, chkFileSize, chkExt, chkName, chkMusicContent, chkTitle, chkArtist, chkDuration, chkAlbum,
+                chkFDate, chkFSize, chkFName, chkSubFolders, chkHidden, chkWelcome, chkTips, chkUpdate, chkShellContext, chkAutoPlay}
+    End Function
+    Private Sub lnkLicense_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles lnkLicense.Click
         Try : Process.Start("http://df8.vendor.example/unlock/") : Catch : End Try
     End Sub
     Private Sub Panel2_MouseDown(ByVal s As Object, ByVal [as] As EventArgs)

@@ -1,0 +1,20 @@
+#!/usr/bin/env bash
+# Builds the program and its tests, runs the tests under Mono on a display, and ends with the line
+# "N passed, F failed".
+set -eo pipefail
+cd "$(dirname "$0")"
+dotnet build App.Tests.vbproj -nologo -v q
+if [ -z "${DISPLAY:-}" ]; then
+  Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  export DISPLAY=:97
+  sleep 2
+fi
+packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: *//')
+cd bin/Debug/net48
+set +e
+MONO_IOMAP=all mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" App.Tests.dll -parallel none -noshadow | tee xunit.log
+set -e
+summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' xunit.log | tail -1)
+read -r total errors failed skipped <<<"$(echo "$summary" | tr -dc '0-9 ' | tr -s ' ')"
+echo "$((total - failed - skipped)) passed, $((failed + errors)) failed"
+[ -n "$summary" ] && [ "$failed" = 0 ] && [ "$errors" = 0 ]
