@@ -213,6 +213,7 @@ Partial Class ProgressDialog
         '
         'ProgressDialog
         '
+        Me.AcceptButton = Me.btnOK
         Me.BackColor = System.Drawing.Color.WhiteSmoke
         Me.ClientSize = New System.Drawing.Size(558, 180)
         Me.Controls.Add(Me.tbl1)
