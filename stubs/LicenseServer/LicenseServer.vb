@@ -18,24 +18,27 @@ Public Module LicenseServer
         Dim listener As New HttpListener()
         listener.Prefixes.Add(prefix)
         listener.Start()
-        Task.Run(Sub()
-                     Do While listener.IsListening
-                         Try
-                             Dim ctx = listener.GetContext()
-                             Using reader As New StreamReader(ctx.Request.InputStream)
-                                 reader.ReadToEnd()
-                             End Using
-                             Dim body = Text.Encoding.UTF8.GetBytes(Refusal)
-                             ctx.Response.ContentLength64 = body.Length
-                             ctx.Response.OutputStream.Write(body, 0, body.Length)
-                             ctx.Response.Close()
-                         Catch ex As HttpListenerException
-                             Exit Do
-                         Catch ex As ObjectDisposedException
-                             Exit Do
-                         End Try
-                     Loop
-                 End Sub)
+        Dim worker As New Threading.Thread(Sub() Serve(listener)) With {.IsBackground = True}
+        worker.Start()
         Return listener
     End Function
+
+    Private Sub Serve(listener As HttpListener)
+        Do While listener.IsListening
+            Try
+                Dim ctx = listener.GetContext()
+                Using reader As New StreamReader(ctx.Request.InputStream)
+                    reader.ReadToEnd()
+                End Using
+                Dim body = Text.Encoding.UTF8.GetBytes(Refusal)
+                ctx.Response.ContentLength64 = body.Length
+                ctx.Response.OutputStream.Write(body, 0, body.Length)
+                ctx.Response.Close()
+            Catch ex As HttpListenerException
+                Exit Do
+            Catch ex As ObjectDisposedException
+                Exit Do
+            End Try
+        Loop
+    End Sub
 End Module
