@@ -28,10 +28,17 @@ Namespace FileDuplicateFinder
             Next
         End Sub
 
-        Private Sub btnSettings_Click(sender As Object, e As EventArgs) Handles btnSettings.Click
-            Using f As New App.Settings.SettingsForm
-                f.ShowDialog(Me)
+        ''' <summary>
+        ''' Shows a part of the program as a dialog of this window, and disposes of it once closed.
+        ''' </summary>
+        Private Sub ShowPart(ByVal part As Form)
+            Using part
+                part.ShowDialog(Me)
             End Using
+        End Sub
+
+        Private Sub btnSettings_Click(sender As Object, e As EventArgs) Handles btnSettings.Click
+            ShowPart(New App.Settings.SettingsForm)
         End Sub
 
         Private Sub btnActivate_Click(sender As Object, e As EventArgs) Handles btnActivate.Click
@@ -45,7 +52,8 @@ Namespace FileDuplicateFinder
                     f.ShowDialog(Me)
                 End Using
             ElseIf result = DialogResult.Yes Then
-                Process.Start("http://df8.vendor.example/unlock/")
+                ' The store is the unlock page of the settings form's licence links.
+                Try : Process.Start("http://df8.vendor.example/unlock/") : Catch : End Try
             End If
         End Sub
 
@@ -57,27 +65,19 @@ Namespace FileDuplicateFinder
         End Sub
 
         Private Sub btnMark_Click(sender As Object, e As EventArgs) Handles btnMark.Click
-            Using f As New MarkingUi.MarkingForm
-                f.ShowDialog(Me)
-            End Using
+            ShowPart(New MarkingUi.MarkingForm)
         End Sub
 
         Private Sub btnMusic_Click(sender As Object, e As EventArgs) Handles btnMusic.Click
-            Using f As New z1wQNbrwT4E4nylFPl.MarkingForm
-                f.ShowDialog(Me)
-            End Using
+            ShowPart(New z1wQNbrwT4E4nylFPl.MarkingForm)
         End Sub
 
         Private Sub btnMove_Click(sender As Object, e As EventArgs) Handles btnMove.Click
-            Using f As New FixTextDialogs.ProgressDialog
-                f.ShowDialog(Me)
-            End Using
+            ShowPart(New FixTextDialogs.ProgressDialog)
         End Sub
 
         Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
-            Using f As New SearchResults.SearchResultsForm
-                f.ShowDialog(Me)
-            End Using
+            ShowPart(New SearchResults.SearchResultsForm)
         End Sub
 
     End Class

@@ -50,7 +50,7 @@ Public Class ProgressDialog
     End Sub
 
     Private Sub StartWork_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        bwWorker.RunWorkerAsync()
+        If Not bwWorker.IsBusy Then bwWorker.RunWorkerAsync()
     End Sub
 
     Private Sub CancelWork_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
