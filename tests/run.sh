@@ -2,13 +2,11 @@
 # Builds the program and its tests, runs the tests under Mono on a display, and ends with the line
 # "N passed, F failed".
 set -eo pipefail
+if [ -z "${DISPLAY:-}" ]; then
+  exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$0" "$@"
+fi
 cd "$(dirname "$0")"
 dotnet build App.Tests.vbproj -nologo -v q
-if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 &
-  export DISPLAY=:97
-  sleep 2
-fi
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: *//')
 cd bin/Debug/net48
 set +e
