@@ -48,7 +48,8 @@ Public Class frmToolTipIcon
     Public Overloads Sub Show(ByVal location As Point)
         Me.Location = location
         MyBase.Show()
-        Me.Refresh()
+        ' Paints the note now: its caller keeps the window thread busy while the note is up.
+        Application.DoEvents()
     End Sub
 End Class
 End Namespace
