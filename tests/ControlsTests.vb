@@ -58,6 +58,7 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub PressingABorderlessDialogToDragItRaisesNoError()
+        UseNewSettingsFile()
         Dim press As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
         Dim onMouseDown = GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
         Using settings As New App.Settings.SettingsForm, box As New ActivationUi2.ActivationForm, mood As New z1wQNbrwT4E4nylFPl.MarkingForm,

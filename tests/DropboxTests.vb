@@ -8,7 +8,7 @@ Public Class DropboxTests
         Dim signIn = AuthorizeAsync()
         Using http As New HttpClient()
             Assert.Contains("continue", Await http.GetStringAsync("http://localhost:3017/authorize"))
-            Dim answer = http.GetAsync("http://localhost:3017/authorize" & secondRequest)
+            Dim tokenRequest = http.GetAsync("http://localhost:3017/authorize" & secondRequest)
             Return Await signIn
         End Using
     End Function

@@ -43,7 +43,7 @@ Public Class LicenseTests
     Public Sub MessageBoxButtonsGiveOkYesAndCancel()
         For Each choice In {("btnOK", DialogResult.OK), ("btnActivate", DialogResult.OK), ("btnBuy", DialogResult.Yes), ("btnX", DialogResult.Cancel)}
             Using box As New ActivationUi2.ActivationForm
-                Dim result = WhenOpened(Of ActivationUi2.ActivationForm)(Sub() box.ShowDialog(), Sub(f) CType(f.Controls.Find(choice.Item1, True)(0), Button).PerformClick())
+                WhenOpened(Of ActivationUi2.ActivationForm)(Sub() box.ShowDialog(), Sub(f) CType(f.Controls.Find(choice.Item1, True)(0), Button).PerformClick())
                 Assert.Equal(choice.Item2, box.DialogResult)
             End Using
         Next

@@ -17,6 +17,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub EachButtonOpensItsPart()
+        UseNewSettingsFile()
         Using main As New MainForm
             main.Show()
             Assert.Equal("File Duplicate Finder", main.lblSpace1.Caption)

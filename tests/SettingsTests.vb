@@ -12,8 +12,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub OkSavesTheOptionsThatANewDialogShows()
-        Dim file = Path.Combine(NewFolder(), "Settings.ini")
-        Setting = LoadStore(file)
+        Dim file = UseNewSettingsFile()
         Using dlg As New SettingsForm
             dlg.Show()
             Assert.False(dlg.chkSHA256.Checked)
@@ -33,8 +32,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub XClosesWithoutSaving()
-        Dim file = Path.Combine(NewFolder(), "Settings.ini")
-        Setting = LoadStore(file)
+        Dim file = UseNewSettingsFile()
         Dim result = DialogResult.None
         Using dlg As New SettingsForm
             WhenOpened(Of SettingsForm)(Sub() result = dlg.ShowDialog(),

@@ -9,16 +9,19 @@ Module Ui
     ''' </summary>
     Function WhenOpened(Of T As Form)(action As Action, Optional handle As Action(Of T) = Nothing) As T
         Dim found As T = Nothing
+        Dim finished = False
         Dim timer As New Timer With {.Interval = 50}
+        ' A tick still queued once the action is over must not touch the forms of a later test.
         AddHandler timer.Tick, Sub()
                                    Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing Then Return
+                                   If f Is Nothing OrElse found IsNot Nothing OrElse finished Then Return
                                    timer.Stop()
                                    found = f
                                    If handle Is Nothing Then f.Close() Else handle(f)
                                End Sub
         timer.Start()
         action()
+        finished = True
         timer.Dispose()
         Return found
     End Function
@@ -47,6 +50,16 @@ Module Ui
             Threading.Thread.Sleep(10)
         Loop
     End Sub
+
+    ''' <summary>
+    ''' Gives the program a new settings file, as its start does with its own.
+    ''' </summary>
+    Function UseNewSettingsFile() As String
+        Dim file = Path.Combine(NewFolder(), "Settings.ini")
+        DuplicateFinder.Setting = New Configuration.SettingsStore
+        DuplicateFinder.Setting.Load(file)
+        Return file
+    End Function
 
     Function NewFolder() As String
         Dim folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
