@@ -9,8 +9,12 @@ cd "$(dirname "$0")"
 dotnet build App.Tests.vbproj -nologo -v q
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: *//')
 cd bin/Debug/net48
+# Mono can hang unloading a test AppDomain, so the tests run in the runner's own domain, and the
+# runner takes the tests' configuration (the licence server settings).
+cp "$packages"/xunit.runner.console/2.9.3/tools/net472/* .
+cp App.Tests.dll.config xunit.console.exe.config
 set +e
-MONO_IOMAP=all mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" App.Tests.dll -parallel none -noshadow | tee xunit.log
+MONO_IOMAP=all timeout 900 mono xunit.console.exe App.Tests.dll -noappdomain -parallel none | tee xunit.log
 set -e
 summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' xunit.log | tail -1)
 read -r total errors failed skipped <<<"$(echo "$summary" | tr -dc '0-9 ' | tr -s ' ')"
