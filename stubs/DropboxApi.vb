@@ -59,7 +59,6 @@ Namespace Dropbox.Api.Files
 
     Public MustInherit Class Metadata
         Public Property Name As String
-        Public Property PathDisplay As String
     End Class
 
     Public Class FileMetadata
@@ -98,21 +97,20 @@ Namespace Dropbox.Api.Files
             Return IO.Path.Combine(Root, path.TrimStart("/"c))
         End Function
 
-        Private Shared Function Describe(localPath As String, path As String) As Metadata
-            If Directory.Exists(localPath) Then Return New FolderMetadata With {.Name = IO.Path.GetFileName(localPath), .PathDisplay = path}
-            Return New FileMetadata With {.Name = IO.Path.GetFileName(localPath), .PathDisplay = path, .Size = CULng(New FileInfo(localPath).Length)}
+        Private Shared Function Describe(localPath As String) As Metadata
+            If Directory.Exists(localPath) Then Return New FolderMetadata With {.Name = IO.Path.GetFileName(localPath)}
+            Return New FileMetadata With {.Name = IO.Path.GetFileName(localPath), .Size = CULng(New FileInfo(localPath).Length)}
         End Function
 
         Public Function ListFolderAsync(path As String) As Task(Of ListFolderResult)
             Return Task.Run(Function() New ListFolderResult With {
-                .Entries = Directory.GetFileSystemEntries(LocalPath(path)).
-                    Select(Function(e) Describe(e, path.TrimEnd("/"c) & "/" & IO.Path.GetFileName(e))).ToList()})
+                .Entries = Directory.GetFileSystemEntries(LocalPath(path)).Select(AddressOf Describe).ToList()})
         End Function
 
         Public Function DeleteV2Async(arg As DeleteArg) As Task(Of DeleteResult)
             Return Task.Run(Function()
                                 Dim target = LocalPath(arg.Path)
-                                Dim result As New DeleteResult With {.Metadata = Describe(target, arg.Path)}
+                                Dim result As New DeleteResult With {.Metadata = Describe(target)}
                                 If Directory.Exists(target) Then Directory.Delete(target, True) Else File.Delete(target)
                                 Return result
                             End Function)
