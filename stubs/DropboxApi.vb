@@ -14,11 +14,13 @@ Namespace Dropbox.Api
         Public ReadOnly Property AccessToken As String
         Public ReadOnly Property Uid As String
         Public ReadOnly Property AccountId As String
+        Public ReadOnly Property State As String
 
-        Public Sub New(accessToken As String, uid As String, accountId As String)
+        Public Sub New(accessToken As String, uid As String, accountId As String, state As String)
             Me.AccessToken = accessToken
             Me.Uid = uid
             Me.AccountId = accountId
+            Me.State = state
         End Sub
     End Class
 
@@ -36,7 +38,8 @@ Namespace Dropbox.Api
             Dim values = text.Split("&"c).Select(Function(p) p.Split({"="c}, 2)).Where(Function(p) p.Length = 2).
                 ToDictionary(Function(p) p(0), Function(p) Uri.UnescapeDataString(p(1)))
             If Not values.ContainsKey("access_token") Then Throw New ArgumentException("The URI holds no access token.")
-            Return New OAuth2Response(values("access_token"), If(values.ContainsKey("uid"), values("uid"), Nothing), If(values.ContainsKey("account_id"), values("account_id"), Nothing))
+            Return New OAuth2Response(values("access_token"), If(values.ContainsKey("uid"), values("uid"), Nothing), If(values.ContainsKey("account_id"), values("account_id"), Nothing),
+                                      If(values.ContainsKey("state"), values("state"), Nothing))
         End Function
     End Class
 

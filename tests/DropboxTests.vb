@@ -4,11 +4,24 @@ Imports DropboxAuth
 
 Public Class DropboxTests
 
-    Private Shared Async Function SignInAsync(secondRequest As String) As Task(Of String)
-        Dim signIn = AuthorizeAsync()
+    ''' <summary>
+    ''' Signs in as a browser would: it loads the sign-in address that the program prints, then loads
+    ''' callback(address) through "continue".
+    ''' </summary>
+    Private Shared Async Function SignInAsync(callback As Func(Of String, String)) As Task(Of String)
+        Dim output As New StringWriter()
+        Dim console = System.Console.Out
+        System.Console.SetOut(output)
+        Dim signIn As Task(Of String)
+        Try
+            signIn = AuthorizeAsync()
+        Finally
+            System.Console.SetOut(console)
+        End Try
+        Dim address = output.ToString().Trim()
         Using http As New HttpClient()
-            Assert.Contains("continue", Await http.GetStringAsync("http://localhost:3017/authorize"))
-            Dim tokenRequest = http.GetAsync("http://localhost:3017/authorize" & secondRequest)
+            Assert.Contains("continue", Await http.GetStringAsync(address))
+            Dim tokenRequest = http.GetAsync(callback(address))
             Return Await signIn
         End Using
     End Function
@@ -19,16 +32,24 @@ Public Class DropboxTests
         File.WriteAllText(Path.Combine(root, "old.txt"), "x")
         Environment.SetEnvironmentVariable("DROPBOX_ROOT", root)
 
-        Assert.Equal("abc", Await SignInAsync("?access_token=abc&uid=1&account_id=x"))
+        Assert.NotEmpty(Await SignInAsync(Function(address) address))
         Dim result = Await DeleteFileAsync("/old.txt")
 
         Assert.Equal("old.txt", result.Metadata.Name)
         Assert.False(File.Exists(Path.Combine(root, "old.txt")))
     End Function
 
+    <Theory>
+    <InlineData("?error=not_approved")>
+    <InlineData("?access_token=abc&uid=1&account_id=x")>
+    Public Async Function RefusedOrForeignCallbackGivesNothing(callback As String) As Task
+        Assert.Null(Await SignInAsync(Function(address) "http://localhost:3017/authorize" & callback))
+    End Function
+
     <Fact>
-    Public Async Function RefusedSignInGivesNothing() As Task
-        Assert.Null(Await SignInAsync("?error=not_approved"))
+    Public Async Function FailedSignInFreesThePortForTheNext() As Task
+        Await Assert.ThrowsAsync(Of ArgumentException)(Function() SignInAsync(Function(address) "http://localhost:3017/authorize?access_token"))
+        Assert.NotEmpty(Await SignInAsync(Function(address) address))
     End Function
 
     <Fact>

@@ -53,10 +53,11 @@ Public Class MainWindowTests
                 main.Show()
                 Threading.SynchronizationContext.SetSynchronizationContext(New PumpContext())
                 main.btnCloud.PerformClick()
+                Dim address = output.ToString().Trim()
                 Dim browser = Task.Run(Async Function()
                                            Using http As New HttpClient()
-                                               Await http.GetStringAsync("http://localhost:3017/authorize")
-                                               Await http.GetAsync("http://localhost:3017/authorize?access_token=tok1")
+                                               Await http.GetStringAsync(address)
+                                               Await http.GetAsync(address)
                                            End Using
                                        End Function)
                 PumpUntil(Function() output.ToString().Contains("a.bin"))
@@ -65,7 +66,7 @@ Public Class MainWindowTests
             Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
             System.Console.SetOut(console)
         End Try
-        Assert.Equal("tok1", DropboxToken)
+        Assert.Contains("access_token=" & DropboxToken & "&", output.ToString())
         Assert.Contains("F    1024 a.bin", output.ToString())
     End Sub
 

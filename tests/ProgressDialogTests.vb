@@ -35,20 +35,42 @@ Public Class ProgressDialogTests
         Assert.Equal(If(removeSubFolders, 0, 3), Directory.GetDirectories(folder).Length)
     End Sub
 
+    <Fact>
+    Public Sub AFolderThatIsNotThereIsReportedAsAnError()
+        Dim caption As String = Nothing
+        Using dlg As New ProgressDialog
+            dlg.Show()
+            Threading.SynchronizationContext.SetSynchronizationContext(New PumpContext())
+            Try
+                dlg.txt_Fix.Text = Path.Combine(NewFolder(), "gone")
+                dlg.btnOK.PerformClick()
+                dlg.Hide()
+                WhenOpened(Of Form)(Sub() PumpUntil(Function() caption IsNot Nothing),
+                                    Sub(box)
+                                        caption = box.Text
+                                        box.Close()
+                                    End Sub)
+            Finally
+                Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+            End Try
+            Assert.Equal("Error", caption)
+            Assert.NotEqual("100%", dlg.lblPercent.Text)
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Runs the dialog's DoWork with a worker that is not started, so that progress is reported at once.
     ''' </summary>
     Private Shared Function RunWork(folder As String, onProgress As Action(Of BackgroundWorker, Integer)) As List(Of Integer)
         Dim reported As New List(Of Integer)
         Using dlg As New ProgressDialog
-            dlg.txt_Fix.Text = folder
             Dim worker As New BackgroundWorker With {.WorkerReportsProgress = True, .WorkerSupportsCancellation = True}
             AddHandler worker.ProgressChanged, Sub(s, e)
                                                    reported.Add(e.ProgressPercentage)
                                                    onProgress(worker, e.ProgressPercentage)
                                                End Sub
             GetType(ProgressDialog).GetMethod("bwWorker_DoWork", BindingFlags.NonPublic Or BindingFlags.Instance).
-                Invoke(dlg, {worker, New DoWorkEventArgs(Nothing)})
+                Invoke(dlg, {worker, New DoWorkEventArgs({folder, False})})
         End Using
         Return reported
     End Function

@@ -15,6 +15,7 @@ Public Class SettingsTests
         Dim file = UseNewSettingsFile()
         Using dlg As New SettingsForm
             dlg.Show()
+            Assert.Same(dlg.CheckLayout, dlg.Label2.Parent)
             Assert.False(dlg.chkSHA256.Checked)
             dlg.chkSHA256.Checked = True
             dlg.chkName.Checked = False

@@ -26,19 +26,26 @@ Module DropboxOAuthHelper
         http.Prefixes.Add(LoopbackHost)
         http.Start()
 
-        ' As in the settings form, a failure to start the browser is swallowed; the listener still
-        ' waits for the sign-in requests.
+        ' Where the browser cannot be started, the address is printed for the user to open; the
+        ' listener still waits for the sign-in requests.
         Try
             System.Diagnostics.Process.Start(AuthorizeUri.AbsoluteUri)
-        Catch : End Try
+        Catch
+            Console.WriteLine(AuthorizeUri.AbsoluteUri)
+        End Try
         ' This answers only the first request to the listener; the token is read from the request
-        ' after it.
-        Await WriteResponseAsync(http)
+        ' after it. The listener is closed however the sign-in ends, so the port is free again.
+        Dim result As OAuth2Response
+        Try
+            Await WriteResponseAsync(http)
 
-        Dim result As OAuth2Response = Await ListenForTokenAsync(http)
-        http.Stop()
+            result = Await ListenForTokenAsync(http)
+        Finally
+            http.Close()
+        End Try
 
-        If result IsNot Nothing Then
+        ' A callback that does not bring back this sign-in's state was not asked for, and is refused.
+        If result IsNot Nothing AndAlso result.State = State Then
             Console.WriteLine("Uid: {0}", result.Uid)
             Console.WriteLine("AccountId: {0}", result.AccountId)
             ' DeleteFileAsync uses this client, so it needs a successful AuthorizeAsync first.
@@ -50,7 +57,7 @@ Module DropboxOAuthHelper
 
 
         Else
-            ' Callers get Nothing when no token came back.
+            ' Callers get Nothing when no token, or no token for this sign-in, came back.
             Return vbNullString
         End If
 

@@ -17,6 +17,7 @@ Public Class ProgressDialog
     Dim FixStr As String
     Dim Status As String
     Dim DoCancel As Boolean
+    Dim Progress As Integer
 
 
     Private Sub Header_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel1.MouseDown
@@ -50,16 +51,26 @@ Public Class ProgressDialog
     End Sub
 
     Private Sub StartWork_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        If Not bwWorker.IsBusy Then bwWorker.RunWorkerAsync()
+        ' The folder and the option are read here, on the form's thread, and handed to the worker;
+        ' the timer also runs on this thread, which has the message loop that it ticks in.
+        If Not bwWorker.IsBusy Then
+            bwWorker.RunWorkerAsync({Me.txt_Fix.Text, Me.Opt1.Checked})
+            xTimer.Start()
+        End If
     End Sub
 
     Private Sub CancelWork_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         bwWorker.CancelAsync()
     End Sub
 
-    Private Sub FinishProgress(sender As Object, e As EventArgs) Handles bwWorker.RunWorkerCompleted
+    Private Sub FinishProgress(sender As Object, e As RunWorkerCompletedEventArgs) Handles bwWorker.RunWorkerCompleted
+        xTimer.Stop()
         Threading.Thread.Sleep(500)
-        lblPercent.Text = "100%"
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Else
+            lblPercent.Text = "100%"
+        End If
     End Sub
 
     Private Sub HandleEventA(sender As Object, e As EventArgs)
@@ -76,7 +87,7 @@ Public Class ProgressDialog
 
 
             'Do task
-            Dim ReArrangeSubFolder = Thread_EJKuDdxcM(Me.txt_Fix.Text, CInt(Me.Opt1.Checked))
+            Dim ReArrangeSubFolder = Thread_EJKuDdxcM(e.Argument(0), CInt(e.Argument(1)))
 
             For i = 0 To ReArrangeSubFolder.Count - 1
                 ' Cancellation is checked only between items, so an item already started always
@@ -89,14 +100,11 @@ Public Class ProgressDialog
                 ' Progress is reported before the item count moves on, so it never reaches 100:
                 ' with 4 items it reports 0, 25, 50, 75.
                 Obj.ReportProgress(100 * i / ReArrangeSubFolder.Count)
-
-                xTimer.Start()
             Next
 
-            xTimer.Stop()
-
         Catch ex As Exception
-
+            ' The error goes on to FinishProgress, which reports it.
+            Throw
         End Try
 
     End Sub
@@ -107,8 +115,12 @@ Public Class ProgressDialog
     End Sub
 
 
+    Private Sub bwWorker_ProgressChanged(sender As Object, e As ProgressChangedEventArgs) Handles bwWorker.ProgressChanged
+        Progress = e.ProgressPercentage
+    End Sub
+
     Private Sub xTimer_Tick(sender As Object, e As EventArgs) Handles xTimer.Tick
-        lblPercent.Text = xTimer.Interval & "%"
+        lblPercent.Text = Progress & "%"
     End Sub
 
 

@@ -62,6 +62,7 @@ Partial Public Class SettingsForm
         Me.chkSubFolders = New CustomControls.ColorModeButton()
         Me.chkHidden = New CustomControls.ColorModeButton()
         Me.TabPage3 = New System.Windows.Forms.TabPage()
+        Me.Label5 = New System.Windows.Forms.Label()
         Me.cmbLanguage = New System.Windows.Forms.ComboBox()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.llblWebsite = New System.Windows.Forms.LinkLabel()
@@ -446,7 +447,7 @@ Partial Public Class SettingsForm
         '
         'TabPage3
         '
-        Me.TabPage3.Controls.Add(Me.Label2)
+        Me.TabPage3.Controls.Add(Me.Label5)
         Me.TabPage3.Controls.Add(Me.cmbLanguage)
         Me.TabPage3.Controls.Add(Me.PictureBox3)
         Me.TabPage3.Controls.Add(Me.llblWebsite)
@@ -460,11 +461,11 @@ Partial Public Class SettingsForm
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.UseVisualStyleBackColor = True
         '
-        'Label2
+        'Label5
         '
-        resources.ApplyResources(Me.Label2, "Label2")
-        Me.Label2.BackColor = System.Drawing.Color.Transparent
-        Me.Label2.Name = "Label2"
+        resources.ApplyResources(Me.Label5, "Label5")
+        Me.Label5.BackColor = System.Drawing.Color.Transparent
+        Me.Label5.Name = "Label5"
         '
         'cmbLanguage
         '
@@ -600,6 +601,7 @@ Partial Public Class SettingsForm
     Friend WithEvents Label1 As Label
     Friend WithEvents Label4 As Label
     Friend WithEvents Label2 As Label
+    Friend WithEvents Label5 As Label
     Friend WithEvents chkSHA256 As CustomControls.ColorModeButton
     Friend WithEvents chkContent As CustomControls.ColorModeButton
     Friend WithEvents chkFileDate As CustomControls.ColorModeButton
