@@ -61,7 +61,7 @@ Public Class ControlsTests
         UseNewSettingsFile()
         Dim press As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
         Dim onMouseDown = GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Using settings As New App.Settings.SettingsForm, box As New ActivationUi2.ActivationForm, mood As New z1wQNbrwT4E4nylFPl.MarkingForm,
+        Using settings As New App.Settings.SettingsForm, box As New ActivationUi2.ActivationForm, mood As New MoodUi.MarkingForm,
               marking As New MarkingUi.MarkingForm, progress As New FixTextDialogs.ProgressDialog
             For Each pressed As Control In {settings.Panel1, box, mood, marking, progress.Panel1}
                 pressed.FindForm().Show()

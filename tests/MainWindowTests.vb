@@ -23,7 +23,7 @@ Public Class MainWindowTests
             Assert.Equal("File Duplicate Finder", main.lblSpace1.Caption)
             Assert.NotNull(WhenOpened(Of App.Settings.SettingsForm)(AddressOf main.btnSettings.PerformClick))
             Assert.NotNull(WhenOpened(Of MarkingUi.MarkingForm)(AddressOf main.btnMark.PerformClick))
-            Assert.NotNull(WhenOpened(Of z1wQNbrwT4E4nylFPl.MarkingForm)(AddressOf main.btnMusic.PerformClick))
+            Assert.NotNull(WhenOpened(Of MoodUi.MarkingForm)(AddressOf main.btnMusic.PerformClick))
             Assert.NotNull(WhenOpened(Of FixTextDialogs.ProgressDialog)(AddressOf main.btnMove.PerformClick))
             Assert.NotNull(WhenOpened(Of SearchResults.SearchResultsForm)(AddressOf main.btnSearch.PerformClick))
 

@@ -1,5 +1,5 @@
 Imports DuplicateFinder
-Imports z1wQNbrwT4E4nylFPl
+Imports MoodUi
 
 Public Class MarkingTests
 

@@ -69,7 +69,7 @@ Namespace FileDuplicateFinder
         End Sub
 
         Private Sub btnMusic_Click(sender As Object, e As EventArgs) Handles btnMusic.Click
-            ShowPart(New z1wQNbrwT4E4nylFPl.MarkingForm)
+            ShowPart(New MoodUi.MarkingForm)
         End Sub
 
         Private Sub btnMove_Click(sender As Object, e As EventArgs) Handles btnMove.Click

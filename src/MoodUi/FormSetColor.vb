@@ -1,4 +1,4 @@
-Namespace z1wQNbrwT4E4nylFPl
+Namespace MoodUi
 ''' <summary>
 ''' Chooses the mark colour: lblColor shows it, and RadioButton2 (no colour) makes it Transparent.
 ''' </summary>

@@ -1,4 +1,4 @@
-Namespace z1wQNbrwT4E4nylFPl
+Namespace MoodUi
 ''' <summary>
 ''' Holds the upper bound that "Set Mood" stores with its OK.
 ''' </summary>

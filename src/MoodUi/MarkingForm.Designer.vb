@@ -1,4 +1,4 @@
-Namespace z1wQNbrwT4E4nylFPl
+Namespace MoodUi
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MarkingForm
     Inherits System.Windows.Forms.Form

@@ -1,4 +1,4 @@
-Namespace z1wQNbrwT4E4nylFPl
+Namespace MoodUi
 ''' <summary>
 ''' The bounds that "Set Mood" stores, kept for the rest of the run.
 ''' </summary>

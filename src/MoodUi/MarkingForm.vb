@@ -1,4 +1,4 @@
-Namespace z1wQNbrwT4E4nylFPl
+Namespace MoodUi
 Public Class MarkingForm
     Private Declare Function SendMessage Lib "User32" Alias "SendMessage" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Private Declare Function ReleaseCapture Lib "User32" Alias "ReleaseCapture" () As Boolean
