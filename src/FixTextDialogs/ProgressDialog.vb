@@ -87,7 +87,7 @@ Public Class ProgressDialog
 
 
             'Do task
-            Dim ReArrangeSubFolder = Thread_EJKuDdxcM(e.Argument(0), CInt(e.Argument(1)))
+            Dim ReArrangeSubFolder = GetSubFolderItems(e.Argument(0), CInt(e.Argument(1)))
 
             For i = 0 To ReArrangeSubFolder.Count - 1
                 ' Cancellation is checked only between items, so an item already started always
@@ -95,7 +95,7 @@ Public Class ProgressDialog
                 If Obj.CancellationPending = True Then
                     Exit For
                 End If
-                ReArrangeSubFolder.ElementAt(i).NQnuNfqrNk()
+                ReArrangeSubFolder.ElementAt(i).MoveFilesUp()
 
                 ' Progress is reported before the item count moves on, so it never reaches 100:
                 ' with 4 items it reports 0, 25, 50, 75.

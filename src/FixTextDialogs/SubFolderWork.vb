@@ -6,7 +6,7 @@ Module SubFolderWork
     ''' <summary>
     ''' One work item per sub folder of Folder. A non-zero Flag removes each sub folder once it is empty.
     ''' </summary>
-    Public Function Thread_EJKuDdxcM(ByVal Folder As String, ByVal Flag As Integer) As List(Of SubFolderItem)
+    Public Function GetSubFolderItems(ByVal Folder As String, ByVal Flag As Integer) As List(Of SubFolderItem)
         Return Directory.GetDirectories(Folder).Select(Function(d) New SubFolderItem(Folder, d, Flag <> 0)).ToList()
     End Function
 
@@ -26,7 +26,7 @@ Public Class SubFolderItem
     ''' <summary>
     ''' Moves the sub folder's files up into the folder, then removes the sub folder when asked and empty.
     ''' </summary>
-    Public Sub NQnuNfqrNk()
+    Public Sub MoveFilesUp()
         For Each f In Directory.GetFiles(SubFolder)
             File.Move(f, Path.Combine(Folder, Path.GetFileName(f)))
         Next
