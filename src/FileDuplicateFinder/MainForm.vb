@@ -3,11 +3,9 @@ Imports System.Management
 Imports System.Runtime.InteropServices
 Imports Dropbox.Api
 Imports BrightIdeasSoftware
-Imports vJnKBB33gaSaY6vfgy0
 Imports CustomControls
 Imports Controls.MediaPreview
 Imports LabelControls
-Imports UyGrmH89gKNojWMOu8
 
 Namespace FileDuplicateFinder
     <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
