@@ -20,7 +20,7 @@ Public Class MarkingForm
         ' Capture is released first so the pressed control gives up the mouse; the caption
         ' hit-test then lets Windows drag the borderless form.
         ReleaseCapture()
-        SendMessage(Me.Handle, &HA1, &H2, 0)
+        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
     Private Sub btnUnmark_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnmark.Click
         FormSetColor.RadioButton2.Checked = True
