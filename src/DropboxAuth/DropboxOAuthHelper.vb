@@ -19,7 +19,7 @@ Module DropboxOAuthHelper
 
     Public Async Function AuthorizeAsync() As Task(Of String)
         Dim State As String = Guid.NewGuid().ToString("N")
-        Dim AuthorizeUri As Uri = DropboxOAuth2Helper.GetAuthorizeUri(OAuthResponseType.Token, ApiKey, redirectUri:=REDIRECTURI, state:=State)
+        Dim AuthorizeUri As Uri = DropboxOAuth2Helper.GetAuthorizeUri(OAuthResponseType.Token, ApiKey, redirectUri:=RedirectUri, state:=State)
         Dim http As HttpListener = New HttpListener()
         ' The prefix must cover the host and port of both redirect URIs, or the listener never
         ' sees the callbacks.
@@ -89,10 +89,8 @@ Module DropboxOAuthHelper
         Else
             ' redirect user to url which will be caught by this web server and parsed for the token
             Dim cburi As String = JSRedirectUri.AbsoluteUri
-            Dim Buffer As Byte() = System.Text.Encoding.UTF8.GetBytes("")
-            Dim BufferStr As String = System.Text.Encoding.UTF8.GetString(Buffer)
-            Dim refreshPage As String = $"<html><head><meta http-equiv=""refresh"" content=""0;url={cburi}?{BufferStr}""></head><body>redirecting...</body></html>"
-            Buffer = System.Text.Encoding.UTF8.GetBytes(refreshPage)
+            Dim refreshPage As String = $"<html><head><meta http-equiv=""refresh"" content=""0;url={cburi}?""></head><body>redirecting...</body></html>"
+            Dim Buffer As Byte() = System.Text.Encoding.UTF8.GetBytes(refreshPage)
             ctx.Response.ContentLength64 = Buffer.Length
             Using oStream As System.IO.MemoryStream = New System.IO.MemoryStream(Buffer)
                 Await oStream.CopyToAsync(ctx.Response.OutputStream)
