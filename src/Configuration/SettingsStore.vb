@@ -9,21 +9,21 @@ Namespace Configuration
         Public Sub New()
         End Sub
 
-        Public Sub Load(s As String)
-            FileLoc = s
+        Public Sub Load(fileName As String)
+            FileLoc = fileName
             xSettingsDB = New Hashtable
             If File.Exists(FileLoc) = False Then
                 File.AppendAllText(FileLoc, "")
             End If
             ' Lines split on CRLF; each non-blank line is key==value, and text after a second ==
             ' is dropped.
-            Dim str = File.ReadAllText(FileLoc).Split(New String() {vbNewLine}, StringSplitOptions.None)
-            For Each _ln In str
-                If _ln.Trim.Length > 0 Then
-                    Dim wm = _ln.Split(New String() {"=="}, StringSplitOptions.None)
+            Dim lines = File.ReadAllText(FileLoc).Split(New String() {vbNewLine}, StringSplitOptions.None)
+            For Each line In lines
+                If line.Trim.Length > 0 Then
+                    Dim pair = line.Split(New String() {"=="}, StringSplitOptions.None)
                     ' A line without == or a repeated key is skipped; the first occurrence wins.
                     Try
-                        xSettingsDB.Add(wm(0), wm(1))
+                        xSettingsDB.Add(pair(0), pair(1))
                     Catch ex As Exception
 
                     End Try
@@ -31,44 +31,44 @@ Namespace Configuration
             Next
         End Sub
 
-        Public Sub Save(s As String)
-            Dim ns = [Get](s)
-            If ns <> "" Then
+        Public Sub Save(key As String)
+            Dim value = [Get](key)
+            If value <> "" Then
                 Clear()
             End If
 
         End Sub
 
         Public Sub Clear()
-            Dim nStr = ""
-            For Each kk As DictionaryEntry In xSettingsDB
-                nStr &= kk.Key & "==" & kk.Value & vbNewLine
+            Dim text = ""
+            For Each entry As DictionaryEntry In xSettingsDB
+                text &= entry.Key & "==" & entry.Value & vbNewLine
             Next
-            File.WriteAllText(FileLoc, nStr)
+            File.WriteAllText(FileLoc, text)
         End Sub
 
-        Public Sub Remove(s As String)
-            If xSettingsDB.Contains(s) Then
-                Call xSettingsDB.Remove(s)
+        Public Sub Remove(key As String)
+            If xSettingsDB.Contains(key) Then
+                Call xSettingsDB.Remove(key)
                 Clear()
             End If
         End Sub
 
-        Public Function [Get](s As String, Optional ByVal [as] As String = "") As String
-            If xSettingsDB.Contains(s) Then
-                Return xSettingsDB.Item(s)
+        Public Function [Get](key As String, Optional ByVal defaultValue As String = "") As String
+            If xSettingsDB.Contains(key) Then
+                Return xSettingsDB.Item(key)
             Else
                 ' A missing key is stored with the default in memory only.
-                Call [Set](s, [as])
-                Return [as]
+                Call [Set](key, defaultValue)
+                Return defaultValue
             End If
         End Function
 
         ''' <summary>
         ''' Adds only; an existing key throws ArgumentException.
         ''' </summary>
-        Public Sub [Set](s As String, [as] As String)
-            xSettingsDB.Add(s, [as])
+        Public Sub [Set](key As String, value As String)
+            xSettingsDB.Add(key, value)
         End Sub
 
     End Class

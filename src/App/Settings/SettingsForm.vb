@@ -19,7 +19,7 @@ Partial Public Class SettingsForm
             Return cs
         End Get
     End Property
-    Private Sub Panel1_MouseDown(ByVal s As Object, ByVal [as] As MouseEventArgs) Handles Panel1.MouseDown
+    Private Sub Panel1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel1.MouseDown
         ' The control that got the MouseDown holds mouse capture. Release it first, or the
         ' system's window drag loop never receives the mouse.
         ReleaseCapture()
@@ -27,34 +27,34 @@ Partial Public Class SettingsForm
         ' since it has no title bar of its own.
         SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HT_CAPTION, 0)
     End Sub
-    Private Sub llblWebsite_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles llblWebsite.Click
+    Private Sub llblWebsite_Click(ByVal sender As Object, ByVal e As EventArgs) Handles llblWebsite.Click
         ' Any failure to start the default handler is swallowed, so the click then does nothing.
         Try
             Process.Start("http://www.vendor.example")
         Catch : End Try
     End Sub
-    Private Sub llblFacebook_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles llblFacebook.Click
+    Private Sub llblFacebook_Click(ByVal sender As Object, ByVal e As EventArgs) Handles llblFacebook.Click
         Try
             Process.Start("https://www.facebook.com/vendorapp")
         Catch : End Try
     End Sub
-    Private Sub llblTWitter_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles llblTWitter.Click
+    Private Sub llblTWitter_Click(ByVal sender As Object, ByVal e As EventArgs) Handles llblTWitter.Click
         Try
             Process.Start("https://twitter.com/vendordev")
         Catch : End Try
     End Sub
-    Private Sub lblLicense_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles lblLicense.Click
+    Private Sub lblLicense_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lblLicense.Click
         Try
             Process.Start("http://df8.vendor.example/unlock/")
         Catch : End Try
     End Sub
-    Private Sub lnkCopyright_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles lnkCopyright.Click
+    Private Sub lnkCopyright_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lnkCopyright.Click
         Try
             Process.Start("http://www.vendor.example/?page_id=417")
         Catch : End Try
 
     End Sub
-    Private Sub lnkReportBug_Click(ByVal s As Object, ByVal [as] As LinkLabelLinkClickedEventArgs) Handles lnkReportBug.LinkClicked
+    Private Sub lnkReportBug_Click(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs) Handles lnkReportBug.LinkClicked
         Try
             ' The version string holds only digits and dots, so it can be appended to the mailto
             ' body without escaping.
@@ -62,9 +62,9 @@ Partial Public Class SettingsForm
         Catch : End Try
 
     End Sub
-    Private Sub btnX_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles btnX.Click
+    Private Sub btnX_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnX.Click
     End Sub
-    Private Sub btnOK_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         ' Each option is stored under its control's name and the settings file is written.
         For Each chk In Options()
             Setting.Remove(chk.Name)
@@ -72,7 +72,7 @@ Partial Public Class SettingsForm
             Setting.Save(chk.Name)
         Next
     End Sub
-    Private Sub SettingsForm_Load(ByVal s As Object, ByVal [as] As EventArgs) Handles Me.Load
+    Private Sub SettingsForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         For Each chk In Options()
             chk.Checked = CBool(Setting.Get(chk.Name, chk.Checked))
         Next
@@ -81,16 +81,16 @@ Partial Public Class SettingsForm
         Return {chkSHA256, chkContent, chkFileDate, chkFileSize, chkExt, chkName, chkMusicContent, chkTitle, chkArtist, chkDuration, chkAlbum,
                 chkFDate, chkFSize, chkFName, chkSubFolders, chkHidden, chkWelcome, chkTips, chkUpdate, chkShellContext, chkAutoPlay}
     End Function
-    Private Sub lnkLicense_Click(ByVal s As Object, ByVal [as] As EventArgs) Handles lnkLicense.Click
+    Private Sub lnkLicense_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lnkLicense.Click
         Try : Process.Start("http://df8.vendor.example/unlock/") : Catch : End Try
     End Sub
-    Private Sub Panel2_MouseDown(ByVal s As Object, ByVal [as] As EventArgs)
+    Private Sub Panel2_MouseDown(ByVal sender As Object, ByVal e As EventArgs)
 
     End Sub
-    Private Sub Button3_Click(ByVal s As Object, ByVal [as] As EventArgs)
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs)
 
     End Sub
-    Private Async Sub lnkDeactivate_LinkClicked(ByVal s As Object, ByVal [as] As LinkLabelLinkClickedEventArgs)
+    Private Async Sub lnkDeactivate_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
 
     End Sub
 End Class
