@@ -37,7 +37,7 @@ Public Class MarkingForm
 
     End Sub
 
-    Private Sub optIgnore_CheckedChanged(sender As Object, e As EventArgs) Handles optUnMark.CheckedChanged
+    Private Sub optUnMark_CheckedChanged(sender As Object, e As EventArgs) Handles optUnMark.CheckedChanged
 
     End Sub
 End Class
