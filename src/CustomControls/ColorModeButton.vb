@@ -41,7 +41,7 @@ Public Class ColorModeButton
         Invalidate()
     End Sub
 
-    Private Sub b1_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
+    Private Sub ColorModeButton_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles Me.Paint
         Dim cL1 As Color = Color.FromArgb(100, 8, 193, 251)
         Dim cL2 As Color = Color.FromArgb(100, 2, 196, 247)
         Dim cL3 As Color = Color.FromArgb(100, 7, 221, 240)
@@ -71,7 +71,7 @@ Public Class ColorModeButton
         e.Graphics.DrawImage([Shared].GetButtonImage(Width, Height, c, 2, True, 10, False, 50, 0, False, 0, 0, 7, 0, Line.MODE.GradientOnBack, Color.FromArgb(100, 0, 0, 0), 1, Color.FromArgb(100, 0, 0, 0), 1), 0, 0)
     End Sub
 
-    Private Sub Command1_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MouseUp
+    Private Sub ColorModeButton_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MouseUp
         If Me.m_Checked Then
             m_Checked = False
         Else
