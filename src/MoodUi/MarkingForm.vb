@@ -35,10 +35,10 @@ Public Class MarkingForm
         If FormSetColor.lblColor.ForeColor = Color.Transparent Then RadioButton2.Checked = True
     End Sub
     Private Function CreateColumn(ByVal headerText As String) As Object
-        Dim colum As New DataGridViewTextBoxColumn
-        colum.HeaderText = headerText
-        DataGridView1.Columns.Add(colum)
-        Return colum
+        Dim column As New DataGridViewTextBoxColumn
+        column.HeaderText = headerText
+        DataGridView1.Columns.Add(column)
+        Return column
     End Function
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         ' Bounds are stored only while chk1 is checked; otherwise earlier values stay unchanged.
