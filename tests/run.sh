@@ -2,8 +2,9 @@
 # Builds the program and its tests, runs the tests under Mono on a display, and ends with the line
 # "N passed, F failed".
 set -eo pipefail
-if [ -z "${DISPLAY:-}" ]; then
-  exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$0" "$@"
+# A DISPLAY set from outside may name no running server, so the tests always get their own.
+if [ -z "${TESTS_ON_XVFB:-}" ]; then
+  TESTS_ON_XVFB=1 exec xvfb-run -a -s "-screen 0 1280x1024x24" bash "$0" "$@"
 fi
 cd "$(dirname "$0")"
 dotnet build App.Tests.vbproj -nologo -v q
